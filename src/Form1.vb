@@ -107,15 +107,15 @@ Public Class Form1
     End Sub
     ''' <summary>
     ''' Runs once a second. tCounter counts ticks, so CheckSafe runs every nmUpDnPoll.Value seconds;
-    ''' for example, 5 gives a check on every fifth tick. The counter is reset inside CheckSafe only
-    ''' after IsSafe has been read.
+    ''' for example, 5 gives a check on every fifth tick. CheckSafe resets the counter, also when
+    ''' IsSafe fails, and a count past a period lowered in Tools checks at once.
     ''' </summary>
     Private Sub TimerPoll_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerPoll.Tick
 
         tCounter = tCounter + 1
         pBoxIcon.BackColor = Color.ForestGreen
 
-        If tCounter = Form2.nmUpDnPoll.Value Then
+        If tCounter >= Form2.nmUpDnPoll.Value Then
 
             CheckSafe()
             ' The icon is green on plain ticks and blue on polling ticks, so it flickers at each
@@ -133,8 +133,8 @@ Public Class Form1
     Sub CheckSafe()
 
         Try
-            isSafe = obs.IsSafe
             tCounter = 0
+            isSafe = obs.IsSafe
 
             If isSafe = True Then
                 lblSafe.BackColor = Color.LimeGreen

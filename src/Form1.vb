@@ -74,6 +74,14 @@ Public Class Form1
             lblSafe.BackColor = Color.Gainsboro
             lblSafe.Text = "N/A"
 
+            ' Let go of the driver, so that the next Connect makes a new one.
+            Try
+                obs.Connected = False
+                obs.Dispose()
+            Catch ex As Exception
+                MessageBox.Show(ex.ToString)
+            End Try
+
         Else
 
             btnConnect.Text = "Disconnect"
@@ -102,6 +110,11 @@ Public Class Form1
             TimerPoll.Enabled = True
 
         Catch ex As Exception
+            ' Tell why, and offer Connect again.
+            MessageBox.Show(ex.Message)
+            btnToggle = 0
+            btnConnect.Text = "Connect"
+            btnChoose.Enabled = True
         End Try
 
     End Sub
@@ -164,9 +177,10 @@ Public Class Form1
             fileString = Now.ToString + "  IsSafe=" & isSafe & vbCrLf
 
             If pathName <> "" Then
+                ' Into the file picked with btnLog, else safety.txt in pathName.
                 ' The third argument True appends, so each poll adds one line such as "<date time>
                 ' IsSafe=True".
-                My.Computer.FileSystem.WriteAllText(pathName + dataFile, fileString, True)
+                My.Computer.FileSystem.WriteAllText(If(My.Settings.dFile <> "", My.Settings.dFile, pathName + dataFile), fileString, True)
             End If
 
         Catch ex As Exception

@@ -3,8 +3,9 @@
 ' on to that driver.
 Namespace ASCOM.DriverAccess
     Public Class SafetyMonitor
+        Implements IDisposable
 
-        Private ReadOnly driver As Object
+        Private driver As Object
 
         Public Sub New(ByVal progId As String)
             driver = CreateObject(progId)
@@ -36,5 +37,10 @@ Namespace ASCOM.DriverAccess
                 Return driver.IsSafe
             End Get
         End Property
+
+        ' Lets go of the driver, as the platform's releases its COM object.
+        Public Sub Dispose() Implements IDisposable.Dispose
+            driver = Nothing
+        End Sub
     End Class
 End Namespace

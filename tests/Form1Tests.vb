@@ -97,6 +97,17 @@ Public Class Form1Tests
                       Assert.False(f.TimerPoll.Enabled)
                       Assert.Equal("N/A", f.lblSafe.Text)
                       Assert.True(f.btnChoose.Enabled)
+
+                      ' A driver that can't be made is told, and Connect is offered again.
+                      App.MySettings.Default.bwf = "No.Such.Driver"
+                      Dim told As Boolean = False
+                      Answer(Sub(box)
+                                 told = True
+                                 box.AcceptButton.PerformClick()
+                             End Sub)
+                      f.btnConnect.PerformClick()
+                      Assert.True(told)
+                      Assert.Equal("Connect", f.btnConnect.Text)
                   End Sub)
     End Sub
 
@@ -137,19 +148,24 @@ Public Class Form1Tests
                   End Sub)
     End Sub
 
+    ' The log goes to the file picked with "...".
     <Fact>
     Public Sub EachPollAppendsALineToTheLog()
         WithForm1(Sub(f)
-                      File.Delete(logFolder + "/safety.txt")
-                      Answer(Sub(box) box.AcceptButton.PerformClick())
+                      Dim picked As String = Path.Combine(Path.GetTempPath(), "picked-safety.txt")
+                      File.Delete(picked)
+                      Answer(Sub(box)
+                                 box.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "safety.txt").Text = picked
+                                 box.AcceptButton.PerformClick()
+                             End Sub)
                       f.btnLog.PerformClick()
                       Assert.True(f.ckbxLog.Enabled AndAlso f.ckbxLog.Checked)
-                      Assert.EndsWith("safety.txt", App.MySettings.Default.dFile)
+                      Assert.Equal(picked, App.MySettings.Default.dFile)
 
                       Forms.Form2.nmUpDnPoll.Value = 1
                       Connect(f)
                       Pump(Function() False, 2.5)
-                      Dim lines As String() = File.ReadAllLines(logFolder + "/safety.txt")
+                      Dim lines As String() = File.ReadAllLines(picked)
                       Assert.InRange(lines.Length, 2, 3)
                       Assert.All(lines, Sub(l) Assert.Matches("^\S.*\S  IsSafe=True$", l))
                   End Sub)
